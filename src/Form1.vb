@@ -920,7 +920,6 @@ Public Class Form1
             End If
         Catch ex As Exception
         End Try
-        Application.Exit()
     End Sub
 
     ''' <summary>
