@@ -12,7 +12,6 @@ Public Class frmDocumentation
             {main.Label34, main.Label33}, {main.Label27, main.Label21}, {main.Label30, main.Label29},
             {main.Label20, main.Label1}, {main.Label32, main.Label31}
         }
-        TextBox1.Clear()
         For i As Integer = 0 To fields.GetUpperBound(0)
             TextBox1.AppendText(fields(i, 0).Text & vbCrLf & main.ToolTip1.GetToolTip(fields(i, 1)) & vbCrLf & vbCrLf)
         Next

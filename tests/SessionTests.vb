@@ -8,12 +8,13 @@ Public Class SessionTests
     Inherits WindowTest
 
     ''' <summary>
-    ''' Opens a session, lets it take a few snapshots and presses Stop.
+    ''' Opens a session, lets it take a few snapshots, presses Stop and lets the last pass settle.
     ''' </summary>
     Private Function StoppedSession() As Form1
         Dim form As Form1 = OpenForm1(Batteries(80, "OK"))
         WaitFor(Function() Snapshots(form).Count >= 4, "a few snapshots")
         OnUi(Sub() form.bstop.PerformClick())
+        Thread.Sleep(1500)
         Return form
     End Function
 
@@ -38,7 +39,6 @@ Public Class SessionTests
     <Fact>
     Public Sub Report_SavedFromASession_LoadsBackAndReplays()
         Dim form As Form1 = StoppedSession()
-        Thread.Sleep(1500)
         Dim report As String = Path.GetTempFileName()
         Dim saved As Integer = OnUi(Function() Snapshots(form).Count)
 
@@ -70,8 +70,6 @@ Public Class SessionTests
     <Fact>
     Public Sub Slider_ShowsTheSnapshotAtItsPosition_NeverTheFirst()
         Dim form As Form1 = StoppedSession()
-        Thread.Sleep(1500)
-
         Dim shown As Boolean() = OnUi(Function()
                                           form.TrackBar1.Value = 2
                                           CallPrivate(form.TrackBar1, "OnScroll", EventArgs.Empty)
