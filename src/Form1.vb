@@ -115,6 +115,7 @@ Public Class Form1
                                End If
                            End Sub)
 
+                    Dim batteryTag As String = Nothing
                     Try
                         Dim searchers As New ManagementObjectSearcher("root\WMI", "SELECT * FROM BatteryStaticData")
                         For Each obj As ManagementObject In searchers.Get()
@@ -123,6 +124,7 @@ Public Class Form1
                             ' The BatteryStaticData row is the one whose UniqueID contains the
                             ' Win32_Battery DeviceID. Only the first such row is used.
                             If uniqueIdString IsNot Nothing AndAlso uniqueIdString.Contains(Device("DeviceID").ToString()) Then
+                                batteryTag = Convert.ToString(obj("Tag"))
                                 Dim DesignedCapacity As Object = obj("DesignedCapacity")
                                 Dim Manufacturer As Object = obj("ManufactureName")
                                 Dim activeObj1 As Object = obj("Active")
@@ -199,7 +201,9 @@ Public Class Form1
                         Dim searcher3 As New ManagementObjectSearcher("Root\WMI", "SELECT * FROM BatteryFullChargedCapacity")
                         For Each obj As ManagementObject In searcher3.Get()
                             Dim tag As String = obj("Tag").ToString()
-                            If tag.Contains(Device("Availability").ToString()) Then
+                            ' The BatteryFullChargedCapacity row used is the one with the Tag of
+                            ' the BatteryStaticData row found above.
+                            If tag = batteryTag Then
                                 Dim FullChargedCapacity As Integer = Convert.ToInt32(obj("FullChargedCapacity"))
                                 Dim designVoltageValue As Double = Volts
                                 Try
@@ -243,20 +247,22 @@ Public Class Form1
                                                              Dim minutes As Double
                                                              Dim runTimeValue As Long
                                                              Dim hours, remainingMinutes, totalMinutes As Integer
-                                                             If runTime IsNot Nothing Then
+                                                             ' 71582788 minutes is what WMI reports when the run
+                                                             ' time is unknown, as on A/C power, and shows N/A.
+                                                             If runTime IsNot Nothing AndAlso Convert.ToInt64(runTime) <> 71582788 Then
                                                                  runTimeValue = Convert.ToInt64(runTime)
                                                                  ' Values above 60000 are treated as milliseconds and
-                                                                 ' divided down to minutes. Smaller values are taken
+                                                                 ' rounded to whole minutes. Smaller values are taken
                                                                  ' as minutes already. For example, 7200000 gives 120
                                                                  ' minutes, shown as "2 hours 0 minutes".
                                                                  If runTimeValue > 60000 Then
-                                                                     minutes = runTimeValue / 60000
+                                                                     minutes = Math.Round(runTimeValue / 60000)
                                                                  Else
                                                                      minutes = runTimeValue
                                                                  End If
                                                                  If minutes >= 60 Then
                                                                      hours = CInt(Math.Floor(minutes / 60))
-                                                                     ' CInt rounds the leftover minutes. For example, 95
+                                                                     ' The leftover minutes are whole. For example, 95
                                                                      ' minutes gives "1 hours 35 minutes".
                                                                      remainingMinutes = CInt(minutes Mod 60)
                                                                      Label10.Text = hours.ToString() & " hours " & remainingMinutes.ToString() & " minutes"
@@ -445,6 +451,7 @@ Public Class Form1
             ' index 1.
             If bitmapList.Count > 1 Then
                 Invoke(Sub()
+                           currentIndex = 1
                            Timer1.Start()
                            bstop.Text = "Restart"
                            bstop.Image = My.Resources.icons8_restart_20
@@ -598,10 +605,8 @@ Public Class Form1
                     ' text label and a red marker 10 px right of the point.
                     Dim batteryPercentage As Integer = batteryData(i) - batteryData(i - 1)
                     If batteryPercentage <> 0 Then
-                        Timer1.Start()
                         Dim batteryPercentageText As String = String.Empty
                         If batteryPercentage > 0 Then
-                            Timer1.Start()
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             graphColor = New SolidBrush(Color.Black)
                             batteryPercentageText = "+ " & batteryPercentage.ToString() & "% - ↑ Up "
@@ -609,7 +614,6 @@ Public Class Form1
                             lbup.Text = batteryPercentageText1
                             lbup.ForeColor = Color.Green
                         Else
-                            Timer1.Start()
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             graphColor = New SolidBrush(Color.Black)
                             batteryPercentageText = batteryPercentage.ToString() & "% - ↓ Down "
@@ -1120,15 +1124,16 @@ Public Class Form1
         e.DrawFocusRectangle()
     End Sub
 
+    Private selectedBatteryIndex As Integer = -1
     Private Sub ComboBox1_SelectedIndexChanged_2(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Me.ActiveControl = Nothing
         If ComboBox1.SelectedIndex >= 0 Then
 
 
-            If ComboBox1.SelectedIndex = ComboBox1.SelectedIndex Then
+            If selectedBatteryIndex = ComboBox1.SelectedIndex Then
 
             Else
-                ComboBox1.SelectedIndex = ComboBox1.SelectedIndex
+                selectedBatteryIndex = ComboBox1.SelectedIndex
                 bitmapList.Clear()
                 stopwatch.Stop()
                 notdetected()

@@ -28,6 +28,10 @@ Public Class BatteryTests
             "W:5700 / L:2850", "SN-0001", "1234Primary-ACME", "15000 mW", "0 mW",
             "50000 mWh (4504.5 mAh)", "1 hours 35 minutes", "30.0 °C", "A/C Power", "Degraded"}, shown)
         Assert.Equal(Color.IndianRed, OnUi(Function() form.Label17.BackColor))
+
+        ' On A/C power WMI reports an unknown run time as 71582788 minutes.
+        EditWmiData(Batteries(64, "Degraded").Replace("EstimatedRunTime=95", "EstimatedRunTime=71582788"))
+        WaitFor(Function() form.Label10.Text = "N/A", "an unknown run time")
     End Sub
 
     <Fact>
@@ -40,5 +44,9 @@ Public Class BatteryTests
 
         WaitFor(Function() form.Text.Contains("[42%]") AndAlso form.lbstatus.Text = "42%" AndAlso form.ProgressBar1.Value = 42, "the new charge")
         Assert.True(OnUi(Function() Snapshots(form).Count) > snapshotsBefore)
+
+        EditWmiData(Batteries(41, "OK"))
+        WaitFor(Function() form.lbup.Text.EndsWith(" -1%"), "the drawn change")
+        Assert.False(OnUi(Function() form.Timer1.Enabled), "replay runs during the live session")
     End Sub
 End Class

@@ -28,12 +28,21 @@ Friend Module FormHost
     End Function
 
     Public Function OnUi(Of T)(work As Func(Of T)) As T
-        Return CType(host.Invoke(work), T)
+        Return CType(Answer(host.BeginInvoke(work)), T)
     End Function
 
     Public Sub OnUi(work As Action)
-        host.Invoke(work)
+        Answer(host.BeginInvoke(work))
     End Sub
+
+    ''' <summary>
+    ''' An exception in a timer tick ends the UI thread under Mono; the test then fails here
+    ''' instead of waiting for it for ever.
+    ''' </summary>
+    Private Function Answer(pending As IAsyncResult) As Object
+        If Not pending.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("The UI thread did not answer")
+        Return host.EndInvoke(pending)
+    End Function
 
     Public Sub WaitFor(condition As Func(Of Boolean), what As String)
         Dim deadline As DateTime = DateTime.Now.AddSeconds(30)
@@ -53,11 +62,12 @@ Friend Module FormHost
             "EstimatedChargeRemaining=" & percent, "EstimatedRunTime=95",
             "[Win32_Battery]", "Name=Secondary Battery", "DeviceID=5678Secondary", "Status=OK",
             "Availability=3", "BatteryStatus=2", "Chemistry=8", "DesignVoltage=7400", "EstimatedChargeRemaining=58",
-            "[root\WMI:BatteryStaticData]", "UniqueID=1234Primary-ACME", "DesignedCapacity=57000",
+            "[root\WMI:BatteryStaticData]", "UniqueID=1234Primary-ACME", "Tag=1", "DesignedCapacity=57000",
             "DesignVoltage=11100", "ManufactureName=ACME Cells", "DefaultAlert1=5700", "DefaultAlert2=2850",
             "SerialNumber=SN-0001",
             "[root\WMI:BatteryStatus]", "Voltage=11100", "ChargeRate=15000", "DischargeRate=0",
-            "[root\WMI:BatteryFullChargedCapacity]", "Tag=2", "FullChargedCapacity=50000",
+            "[root\WMI:BatteryFullChargedCapacity]", "Tag=2", "FullChargedCapacity=33000",
+            "[root\WMI:BatteryFullChargedCapacity]", "Tag=1", "FullChargedCapacity=50000",
             "[root\WMI:MSAcpi_ThermalZoneTemperature]", "CurrentTemperature=3032")
     End Function
 
@@ -71,6 +81,11 @@ Friend Module FormHost
         Environment.SetEnvironmentVariable("WMI_DATA", dataFile)
         Dim form As Form1 = OnUi(Function()
                                      Dim main As Form1 = Global.uBattery.My.Forms.Form1
+                                     ' Mono records the thread that owns a form when its handle is first
+                                     ' asked for, and Show alone may leave that until after Load. Until
+                                     ' then, Invoke from the threads Form1_Load starts runs on their own
+                                     ' thread, and the sampler can stall.
+                                     Dim handle As IntPtr = main.Handle
                                      main.Show()
                                      Return main
                                  End Function)

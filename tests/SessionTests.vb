@@ -50,6 +50,14 @@ Public Class SessionTests
         WaitFor(Function() form.PictureBox1.Image Is loaded(1), "the replay of the second snapshot")
         WaitFor(Function() form.PictureBox1.Image Is loaded(2), "the replay of the third snapshot")
         Assert.False(OnUi(Function() form.bload.Enabled))
+
+        Dim smaller As String = Path.GetTempFileName()
+        Using stream As FileStream = File.Create(smaller)
+            Call New BinaryFormatter().Serialize(stream, New List(Of Bitmap) From {New Bitmap(2, 2), New Bitmap(2, 2)})
+        End Using
+        CallPrivate(form, "LoadBitmapList", smaller)
+        Dim replayed As List(Of Bitmap) = OnUi(Function() Snapshots(form))
+        WaitFor(Function() form.PictureBox1.Image Is replayed(1), "the replay of a smaller report from its start")
     End Sub
 
     <Fact>
