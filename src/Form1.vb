@@ -1124,7 +1124,11 @@ Public Class Form1
         e.DrawFocusRectangle()
     End Sub
 
-    Private selectedBatteryIndex As Integer = -1
+    ''' <summary>
+    ''' The battery whose data is shown. LoadBatteryInfo selects and shows index 0 itself, so only a
+    ''' later change of battery resets the graph here.
+    ''' </summary>
+    Private selectedBatteryIndex As Integer = 0
     Private Sub ComboBox1_SelectedIndexChanged_2(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Me.ActiveControl = Nothing
         If ComboBox1.SelectedIndex >= 0 Then
