@@ -29,7 +29,7 @@ Partial Class Form1
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lbstatus = New System.Windows.Forms.Label()
-        Me.lbmanufactur = New System.Windows.Forms.Label()
+        Me.lbchemistry = New System.Windows.Forms.Label()
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.lbvolt = New System.Windows.Forms.Label()
         Me.TextBox4 = New System.Windows.Forms.TextBox()
@@ -163,18 +163,18 @@ Partial Class Form1
         Me.lbstatus.TabIndex = 21
         Me.lbstatus.Text = "N/A"
         '
-        'lbmanufactur
+        'lbchemistry
         '
-        Me.lbmanufactur.BackColor = System.Drawing.SystemColors.Control
-        Me.lbmanufactur.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lbmanufactur.Cursor = System.Windows.Forms.Cursors.Help
-        Me.lbmanufactur.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbmanufactur.Location = New System.Drawing.Point(68, 87)
-        Me.lbmanufactur.Name = "lbmanufactur"
-        Me.lbmanufactur.Size = New System.Drawing.Size(130, 18)
-        Me.lbmanufactur.TabIndex = 23
-        Me.lbmanufactur.Text = "N/A"
-        Me.lbmanufactur.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lbchemistry.BackColor = System.Drawing.SystemColors.Control
+        Me.lbchemistry.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbchemistry.Cursor = System.Windows.Forms.Cursors.Help
+        Me.lbchemistry.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbchemistry.Location = New System.Drawing.Point(68, 87)
+        Me.lbchemistry.Name = "lbchemistry"
+        Me.lbchemistry.Size = New System.Drawing.Size(130, 18)
+        Me.lbchemistry.TabIndex = 23
+        Me.lbchemistry.Text = "N/A"
+        Me.lbchemistry.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'TextBox3
         '
@@ -964,7 +964,7 @@ Partial Class Form1
         Me.Controls.Add(Me.lbvolt)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.TextBox3)
-        Me.Controls.Add(Me.lbmanufactur)
+        Me.Controls.Add(Me.lbchemistry)
         Me.Controls.Add(Me.lbstatus)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
@@ -1000,7 +1000,7 @@ Partial Class Form1
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents lbstatus As System.Windows.Forms.Label
-    Friend WithEvents lbmanufactur As System.Windows.Forms.Label
+    Friend WithEvents lbchemistry As System.Windows.Forms.Label
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents lbvolt As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label

@@ -70,7 +70,7 @@ Public Class Form1
                                End If
                                PercentText = Percent
 
-                               lbmanufactur.Text = Technology
+                               lbchemistry.Text = Technology
 
                                ' Every status other than "OK" in this list is highlighted red. An
                                ' unlisted status shows N/A and keeps the previous background.
@@ -456,7 +456,7 @@ Public Class Form1
                            bstop.Text = "Restart"
                            bstop.Image = My.Resources.icons8_restart_20
                            lbstatus.Text = "N/A"
-                           lbmanufactur.Text = "N/A"
+                           lbchemistry.Text = "N/A"
                            lbvolt.Text = "N/A"
                            Label15.Text = "N/A"
                            Label13.Text = "N/A"
@@ -704,7 +704,7 @@ Public Class Form1
         Invoke(Sub()
                    PictureBox1.Image = Nothing
                    lbstatus.Text = "-"
-                   lbmanufactur.Text = "-"
+                   lbchemistry.Text = "-"
                    lbvolt.Text = "-"
                End Sub)
     End Sub
@@ -771,7 +771,7 @@ Public Class Form1
                                bstop.Text = "Restart"
                                bstop.Image = My.Resources.icons8_restart_20
                                lbstatus.Text = "N/A"
-                               lbmanufactur.Text = "N/A"
+                               lbchemistry.Text = "N/A"
                                lbvolt.Text = "N/A"
                                Label15.Text = "N/A"
                                Label13.Text = "N/A"
@@ -1205,7 +1205,7 @@ Public Class Form1
             bsave.Enabled = True
 
             lbstatus.Text = "N/A"
-            lbmanufactur.Text = "N/A"
+            lbchemistry.Text = "N/A"
             lbvolt.Text = "N/A"
             Label15.Text = "N/A"
             Label13.Text = "N/A"
@@ -1274,7 +1274,7 @@ Public Class Form1
     Public Sub tooltipcomp()
         ToolTip1.SetToolTip(ComboBox1, "List of batteries connected to your device.")
         ToolTip1.SetToolTip(lbstatus, "Current Battery percentage.")
-        ToolTip1.SetToolTip(lbmanufactur, "Chemistry in battery data refers to the type of chemistry or composition of the materials used in the battery." &
+        ToolTip1.SetToolTip(lbchemistry, "Chemistry in battery data refers to the type of chemistry or composition of the materials used in the battery." &
                     vbCrLf & "Each type of battery chemistry has unique characteristics that affect the battery's capacity, voltage, lifespan and performance.")
         ToolTip1.SetToolTip(lbvolt, "Voltage is the nominal or standard voltage that the battery has been designed for by the manufacturer." & vbCrLf & "This voltage reflects the value that the battery should produce when working under optimal conditions.)")
         ToolTip1.SetToolTip(Label15, "Shows the temperature value of your battery in Celsius.")

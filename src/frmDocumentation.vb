@@ -6,7 +6,7 @@ Public Class frmDocumentation
     Private Sub frmDocumentation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim main As Form1 = My.Forms.Form1
         Dim fields As Control(,) = {
-            {main.Label3, main.ComboBox1}, {main.Label2, main.lbstatus}, {main.Label4, main.lbmanufactur},
+            {main.Label3, main.ComboBox1}, {main.Label2, main.lbstatus}, {main.Label4, main.lbchemistry},
             {main.Label6, main.lbvolt}, {main.Label16, main.Label15}, {main.Label12, main.Label13},
             {main.Label19, main.Label10}, {main.Label18, main.Label23}, {main.Label22, main.Label17},
             {main.Label34, main.Label33}, {main.Label27, main.Label21}, {main.Label30, main.Label29},

@@ -19,7 +19,7 @@ Public Class BatteryTests
         WaitFor(Function() form.Label15.Text <> "N/A" AndAlso form.lbvolt.Text.EndsWith(" V") AndAlso form.Label10.Text <> "N/A", "the details")
 
         Dim shown As String() = OnUi(Function() New String() {
-            form.lbstatus.Text, form.lbvolt.Text, form.lbmanufactur.Text, form.Label13.Text, form.Label5.Text,
+            form.lbstatus.Text, form.lbvolt.Text, form.lbchemistry.Text, form.Label13.Text, form.Label5.Text,
             form.Label33.Text, form.Label35.Text, form.Label37.Text, form.Label1.Text, form.Label31.Text,
             form.Label29.Text, form.Label10.Text, form.Label15.Text, form.Label23.Text, form.Label17.Text})
 
