@@ -517,7 +517,7 @@ Public Class Form1
         Dim bitmap As New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim g As Graphics = Graphics.FromImage(bitmap)
         Dim fontTitle As New Font("Arial", 9, FontStyle.Bold)
-        Dim graphColor As New SolidBrush(Color.Green)
+        Dim percentageBrush As New SolidBrush(Color.Green)
 
         Dim gradientStart As New Point(PictureBox1.Width \ 2, 0)
         Dim gradientEnd As New Point(PictureBox1.Width \ 2, PictureBox1.Height)
@@ -608,29 +608,26 @@ Public Class Form1
                         Dim batteryPercentageText As String = String.Empty
                         If batteryPercentage > 0 Then
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
-                            graphColor = New SolidBrush(Color.Black)
+                            percentageBrush = New SolidBrush(Color.Black)
                             batteryPercentageText = "+ " & batteryPercentage.ToString() & "% - ↑ Up "
                             Dim batteryPercentageText1 As String = "↑ Power Up " & "+ " & batteryPercentage.ToString() & "%"
                             lbup.Text = batteryPercentageText1
                             lbup.ForeColor = Color.Green
                         Else
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
-                            graphColor = New SolidBrush(Color.Black)
+                            percentageBrush = New SolidBrush(Color.Black)
                             batteryPercentageText = batteryPercentage.ToString() & "% - ↓ Down "
                             Dim batteryPercentageText2 As String = "↓ Power Down " & batteryPercentage.ToString() & "%"
                             lbup.Text = batteryPercentageText2
                             lbup.ForeColor = Color.Red
                         End If
 
-                        Dim percentageFont As Font = fontTitle
-                        Dim percentageBrush As SolidBrush = graphColor
-
                         ' From 85% upward the change label is drawn below the point, so it stays
                         ' inside the top of the image.
                         If batteryData(i) >= 85 Then
                             g.DrawString(batteryPercentageText, fontTitle, percentageBrush, currX + 10, currY + 5)
                         Else
-                            g.DrawString(batteryPercentageText, percentageFont, percentageBrush, currX + 10, currY - 15)
+                            g.DrawString(batteryPercentageText, fontTitle, percentageBrush, currX + 10, currY - 15)
                         End If
 
                         Dim redLineX As Integer = currX + 10
@@ -650,9 +647,9 @@ Public Class Form1
         backgroundOffset = (backgroundOffset + 2) Mod gridSpacing
         isRunning = Not isRunning
 
-        Dim blackColor As New SolidBrush(Color.DarkRed)
-        Dim greyColor As New SolidBrush(Color.Red)
-        Dim greyColor1 As New SolidBrush(Color.Black)
+        Dim darkRedBrush As New SolidBrush(Color.DarkRed)
+        Dim redBrush As New SolidBrush(Color.Red)
+        Dim blackBrush As New SolidBrush(Color.Black)
         Dim fontTitle1 As New Font("Arial", 13, FontStyle.Bold)
         Dim fontTitle2 As New Font("Arial", 10, FontStyle.Bold)
         Dim fontNormal As New Font("Arial", 9, FontStyle.Regular)
@@ -684,13 +681,13 @@ Public Class Form1
         ' The text offsets are counted up from the bottom and suit the designer height of about
         ' 472. The top line lands at 463 - 450 = 13 px, and a shorter box would push it above the
         ' image.
-        g.DrawString("Charge Rate", fontNormal, blackColor, position, PictureBox1.Height - markerBottomPos - 450)
-        g.DrawString(Label1.Text, fontTitle2, greyColor, position, PictureBox1.Height - markerBottomPos - 435)
-        g.DrawString("Discharge Rate", fontNormal, blackColor, position, PictureBox1.Height - markerBottomPos - 410)
-        g.DrawString(Label31.Text, fontTitle2, greyColor, position, PictureBox1.Height - markerBottomPos - 395)
-        g.DrawString(Label21.Text, fontTitle1, greyColor1, position, PictureBox1.Height - markerBottomPos - 60)
-        g.DrawString(currentTimee, fontTitle1, greyColor1, position, PictureBox1.Height - markerBottomPos - 40)
-        g.DrawString(lbup.Text, fontUpDown, greyColor, position, PictureBox1.Height - markerBottomPos - 20)
+        g.DrawString("Charge Rate", fontNormal, darkRedBrush, position, PictureBox1.Height - markerBottomPos - 450)
+        g.DrawString(Label1.Text, fontTitle2, redBrush, position, PictureBox1.Height - markerBottomPos - 435)
+        g.DrawString("Discharge Rate", fontNormal, darkRedBrush, position, PictureBox1.Height - markerBottomPos - 410)
+        g.DrawString(Label31.Text, fontTitle2, redBrush, position, PictureBox1.Height - markerBottomPos - 395)
+        g.DrawString(Label21.Text, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 60)
+        g.DrawString(currentTimee, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 40)
+        g.DrawString(lbup.Text, fontUpDown, redBrush, position, PictureBox1.Height - markerBottomPos - 20)
         ' Every frame becomes a snapshot. At roughly one pass per second, a full session yields
         ' about 900 bitmaps, all kept in memory.
         AddBitmapToList(bitmap)
