@@ -127,19 +127,16 @@ Public Class Form1
                                 batteryTag = Convert.ToString(obj("Tag"))
                                 Dim DesignedCapacity As Object = obj("DesignedCapacity")
                                 Dim Manufacturer As Object = obj("ManufactureName")
-                                Dim activeObj1 As Object = obj("Active")
                                 Dim WarningLevel As Object = obj("DefaultAlert1")
                                 Dim LowLevel As Object = obj("DefaultAlert2")
                                 Dim SerialNumber As Object = obj("SerialNumber")
                                 Dim UniqueId As Object = obj("UniqueID")
 
-                                Dim designCapacityToShow As Double = Volts
-
                                 If DesignedCapacity IsNot Nothing Then
                                     Dim capacityValue As Double = Convert.ToDouble(DesignedCapacity)
                                     ' DesignedCapacity is in mWh, and dividing by volts gives mAh.
                                     ' For example, 57000 mWh / 11.1 V = 5135.14 mAh.
-                                    Dim CapacityMah As Double = capacityValue / designCapacityToShow
+                                    Dim CapacityMah As Double = capacityValue / Volts
                                     Invoke(Sub()
                                                Label13.Text = DesignedCapacity & " mWh (" & CapacityMah.ToString("F2") & " mAh)"
                                                Label5.Text = If(Manufacturer IsNot Nothing, Manufacturer.ToString(), "Unknown")
@@ -583,19 +580,6 @@ Public Class Form1
                     g.DrawLine(batteryPen, prevX, prevY, currX, currY)
                 End If
 
-                Dim charginPen As Pen
-
-                Select Case i Mod 4
-                    Case 0
-                        charginPen = New Pen(Color.White, 0)
-                    Case 1
-                        charginPen = New Pen(Color.White, 0)
-                    Case 2
-                        charginPen = New Pen(Color.White, 0)
-                    Case Else
-                        charginPen = New Pen(Color.White, 0)
-                End Select
-
                 ' The hidden TextBox1 holds the formatted voltage, copied to the visible label on
                 ' every frame.
                 lbvolt.Text = TextBox1.Text
@@ -610,15 +594,13 @@ Public Class Form1
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             percentageBrush = New SolidBrush(Color.Black)
                             batteryPercentageText = "+ " & batteryPercentage.ToString() & "% - ↑ Up "
-                            Dim batteryPercentageText1 As String = "↑ Power Up " & "+ " & batteryPercentage.ToString() & "%"
-                            lbup.Text = batteryPercentageText1
+                            lbup.Text = "↑ Power Up " & "+ " & batteryPercentage.ToString() & "%"
                             lbup.ForeColor = Color.Green
                         Else
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             percentageBrush = New SolidBrush(Color.Black)
                             batteryPercentageText = batteryPercentage.ToString() & "% - ↓ Down "
-                            Dim batteryPercentageText2 As String = "↓ Power Down " & batteryPercentage.ToString() & "%"
-                            lbup.Text = batteryPercentageText2
+                            lbup.Text = "↓ Power Down " & batteryPercentage.ToString() & "%"
                             lbup.ForeColor = Color.Red
                         End If
 
@@ -656,10 +638,7 @@ Public Class Form1
         Dim fontUpDown As New Font("Arial", 6.5, FontStyle.Bold)
         ' The wall-clock time and Label21's elapsed time are drawn into the image, so each saved
         ' snapshot carries when it was captured.
-        Dim currentTimee As String = DateTime.Now.ToString("HH:mm:ss")
-        Dim textSize As SizeF = g.MeasureString(currentTimee, fontTitle1)
-        Dim textWidth As Integer = CInt(textSize.Width)
-        Dim marginEast As Integer = CInt(((PictureBox1.Width) - (textWidth)) * 1)
+        Dim currentTime As String = DateTime.Now.ToString("HH:mm:ss")
         ' The right-hand text column starts at five sixths of the width. For example, 652 / 1.2
         ' gives 543.
         Dim position As Integer = CInt(PictureBox1.Width / 1.2)
@@ -686,7 +665,7 @@ Public Class Form1
         g.DrawString("Discharge Rate", fontNormal, darkRedBrush, position, PictureBox1.Height - markerBottomPos - 410)
         g.DrawString(Label31.Text, fontTitle2, redBrush, position, PictureBox1.Height - markerBottomPos - 395)
         g.DrawString(Label21.Text, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 60)
-        g.DrawString(currentTimee, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 40)
+        g.DrawString(currentTime, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 40)
         g.DrawString(lbup.Text, fontUpDown, redBrush, position, PictureBox1.Height - markerBottomPos - 20)
         ' Every frame becomes a snapshot. At roughly one pass per second, a full session yields
         ' about 900 bitmaps, all kept in memory.
@@ -804,11 +783,8 @@ Public Class Form1
                            Label9.Text = ElapsedText
                        End Sub)
 
-                Dim infoText As String = "Battery normal"
-
                 Dim currentTime As DateTime = DateTime.Now
                 Dim exactTime As DateTime = CDate(currentTime.ToString("HH:mm:ss"))
-                Dim timeDifference As TimeSpan = exactTime - lastUpdateTime
                 lastBatteryStatus = Percent
                 lastUpdateTime = exactTime
 
@@ -1111,8 +1087,7 @@ Public Class Form1
 
         ' The 16×16 icon sits at the left, and the text starts 5 px to its right.
         Dim iconRect As New Rectangle(e.Bounds.Left + 2, e.Bounds.Top + 0, 16, 16)
-        Dim tes As Image = My.Resources.battery_status
-        e.Graphics.DrawImage(tes, iconRect)
+        e.Graphics.DrawImage(My.Resources.battery_status, iconRect)
 
         Dim itemText As String = CStr(ComboBox1.Items(e.Index))
         Dim myTextBound As New Rectangle(iconRect.Right + 5, e.Bounds.Top, e.Bounds.Width - iconRect.Width - 5, e.Bounds.Height)
