@@ -117,8 +117,8 @@ Public Class Form1
 
                     Dim batteryTag As String = Nothing
                     Try
-                        Dim searchers As New ManagementObjectSearcher("root\WMI", "SELECT * FROM BatteryStaticData")
-                        For Each obj As ManagementObject In searchers.Get()
+                        Dim staticDataSearcher As New ManagementObjectSearcher("root\WMI", "SELECT * FROM BatteryStaticData")
+                        For Each obj As ManagementObject In staticDataSearcher.Get()
                             Dim uniqueIdString As String = obj("UniqueID").ToString()
 
                             ' The BatteryStaticData row is the one whose UniqueID contains the
@@ -195,8 +195,8 @@ Public Class Form1
                     End Try
 
                     Try
-                        Dim searcher3 As New ManagementObjectSearcher("Root\WMI", "SELECT * FROM BatteryFullChargedCapacity")
-                        For Each obj As ManagementObject In searcher3.Get()
+                        Dim fullChargeSearcher As New ManagementObjectSearcher("Root\WMI", "SELECT * FROM BatteryFullChargedCapacity")
+                        For Each obj As ManagementObject In fullChargeSearcher.Get()
                             Dim tag As String = obj("Tag").ToString()
                             ' The BatteryFullChargedCapacity row used is the one with the Tag of
                             ' the BatteryStaticData row found above.
@@ -233,9 +233,9 @@ Public Class Form1
 
                     Try
 
-                        Dim searcher4 As New ManagementObjectSearcher("SELECT * FROM CIM_Battery")
+                        Dim runTimeSearcher As New ManagementObjectSearcher("SELECT * FROM CIM_Battery")
                         Dim RunTimeObject As ManagementObject
-                        For Each RunTimeObject In searcher4.Get()
+                        For Each RunTimeObject In runTimeSearcher.Get()
                             Dim deviceID As String = RunTimeObject("DeviceID").ToString()
 
                             If deviceID.Contains(Device("DeviceID").ToString()) Then
