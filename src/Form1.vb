@@ -525,7 +525,7 @@ Public Class Form1
         Dim markerBottomPos As Integer = 9
 
         Dim gridSpacing As Integer = 60
-        Dim horizontalMargin As Integer = 0 - backgroundOffset
+        Dim horizontalMargin As Integer = -backgroundOffset
 
         Dim colors() As Color = {
             Color.DarkRed,
@@ -1086,7 +1086,7 @@ Public Class Form1
         e.DrawBackground()
 
         ' The 16×16 icon sits at the left, and the text starts 5 px to its right.
-        Dim iconRect As New Rectangle(e.Bounds.Left + 2, e.Bounds.Top + 0, 16, 16)
+        Dim iconRect As New Rectangle(e.Bounds.Left + 2, e.Bounds.Top, 16, 16)
         e.Graphics.DrawImage(My.Resources.battery_status, iconRect)
 
         Dim itemText As String = CStr(ComboBox1.Items(e.Index))
