@@ -587,29 +587,29 @@ Public Class Form1
                 If i > 0 Then
                     ' This is the change between consecutive samples. Any non-zero change gets a
                     ' text label and a red marker 10 px right of the point.
-                    Dim batteryPercentage As Integer = batteryData(i) - batteryData(i - 1)
-                    If batteryPercentage <> 0 Then
-                        Dim batteryPercentageText As String = String.Empty
-                        If batteryPercentage > 0 Then
+                    Dim percentageChange As Integer = batteryData(i) - batteryData(i - 1)
+                    If percentageChange <> 0 Then
+                        Dim percentageChangeText As String = String.Empty
+                        If percentageChange > 0 Then
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             percentageBrush = New SolidBrush(Color.Black)
-                            batteryPercentageText = "+ " & batteryPercentage.ToString() & "% - ↑ Up "
-                            lbup.Text = "↑ Power Up " & "+ " & batteryPercentage.ToString() & "%"
+                            percentageChangeText = "+ " & percentageChange.ToString() & "% - ↑ Up "
+                            lbup.Text = "↑ Power Up " & "+ " & percentageChange.ToString() & "%"
                             lbup.ForeColor = Color.Green
                         Else
                             fontTitle = New Font("Arial", 9, FontStyle.Bold)
                             percentageBrush = New SolidBrush(Color.Black)
-                            batteryPercentageText = batteryPercentage.ToString() & "% - ↓ Down "
-                            lbup.Text = "↓ Power Down " & batteryPercentage.ToString() & "%"
+                            percentageChangeText = percentageChange.ToString() & "% - ↓ Down "
+                            lbup.Text = "↓ Power Down " & percentageChange.ToString() & "%"
                             lbup.ForeColor = Color.Red
                         End If
 
                         ' From 85% upward the change label is drawn below the point, so it stays
                         ' inside the top of the image.
                         If batteryData(i) >= 85 Then
-                            g.DrawString(batteryPercentageText, fontTitle, percentageBrush, currX + 10, currY + 5)
+                            g.DrawString(percentageChangeText, fontTitle, percentageBrush, currX + 10, currY + 5)
                         Else
-                            g.DrawString(batteryPercentageText, fontTitle, percentageBrush, currX + 10, currY - 15)
+                            g.DrawString(percentageChangeText, fontTitle, percentageBrush, currX + 10, currY - 15)
                         End If
 
                         Dim redLineX As Integer = currX + 10
