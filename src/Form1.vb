@@ -632,8 +632,8 @@ Public Class Form1
         Dim darkRedBrush As New SolidBrush(Color.DarkRed)
         Dim redBrush As New SolidBrush(Color.Red)
         Dim blackBrush As New SolidBrush(Color.Black)
-        Dim fontTitle1 As New Font("Arial", 13, FontStyle.Bold)
-        Dim fontTitle2 As New Font("Arial", 10, FontStyle.Bold)
+        Dim fontTime As New Font("Arial", 13, FontStyle.Bold)
+        Dim fontRate As New Font("Arial", 10, FontStyle.Bold)
         Dim fontNormal As New Font("Arial", 9, FontStyle.Regular)
         Dim fontUpDown As New Font("Arial", 6.5, FontStyle.Bold)
         ' The wall-clock time and Label21's elapsed time are drawn into the image, so each saved
@@ -661,11 +661,11 @@ Public Class Form1
         ' 472. The top line lands at 463 - 450 = 13 px, and a shorter box would push it above the
         ' image.
         g.DrawString("Charge Rate", fontNormal, darkRedBrush, position, PictureBox1.Height - markerBottomPos - 450)
-        g.DrawString(Label1.Text, fontTitle2, redBrush, position, PictureBox1.Height - markerBottomPos - 435)
+        g.DrawString(Label1.Text, fontRate, redBrush, position, PictureBox1.Height - markerBottomPos - 435)
         g.DrawString("Discharge Rate", fontNormal, darkRedBrush, position, PictureBox1.Height - markerBottomPos - 410)
-        g.DrawString(Label31.Text, fontTitle2, redBrush, position, PictureBox1.Height - markerBottomPos - 395)
-        g.DrawString(Label21.Text, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 60)
-        g.DrawString(currentTime, fontTitle1, blackBrush, position, PictureBox1.Height - markerBottomPos - 40)
+        g.DrawString(Label31.Text, fontRate, redBrush, position, PictureBox1.Height - markerBottomPos - 395)
+        g.DrawString(Label21.Text, fontTime, blackBrush, position, PictureBox1.Height - markerBottomPos - 60)
+        g.DrawString(currentTime, fontTime, blackBrush, position, PictureBox1.Height - markerBottomPos - 40)
         g.DrawString(lbup.Text, fontUpDown, redBrush, position, PictureBox1.Height - markerBottomPos - 20)
         ' Every frame becomes a snapshot. At roughly one pass per second, a full session yields
         ' about 900 bitmaps, all kept in memory.
